@@ -87,6 +87,7 @@ Public Class CaptureTests
                                    shown = Application.OpenForms.OfType(Of About).Single
                                    wasModal = shown.Modal
                                    CType(shown.AcceptButton, Button).PerformClick()
+                                   If shown.Visible Then shown.Close() ' OK failed to close it
                                End Sub
         timer.Start()
         capture.AboutToolStripMenuItem.PerformClick()
