@@ -55,14 +55,14 @@ Public Class Capture
         If currentLine.ToUpper.Contains("PQA") = True Or iPQA > 1 Then
             ' The blank line that ends a report is stored too, so it is written out as an empty
             ' cell.
-            ArrayPQA(iPQA) = currentLine
+            If iPQA < ArrayPQA.Length Then ArrayPQA(iPQA) = currentLine
             incrementElement("iPQA")
             If currentLine = "" Then
                 dumpDataToWorksheet()
             End If
             currentLine = ""
         ElseIf iPQA = 1 Then
-            ArrayBarcode(iBarcode) = currentLine
+            If iBarcode < ArrayBarcode.Length Then ArrayBarcode(iBarcode) = currentLine
             incrementElement("iBarcode")
             currentLine = ""
         End If
@@ -124,6 +124,8 @@ Public Class Capture
                 Try
                     If iBarcode < ArrayBarcode.Length Then
                         iBarcode = iBarcode + 1
+                    Else
+                        MsgBox("Maximum Hit")
                     End If
                 Catch e As Exception
                     MsgBox("Maximum Hit")
@@ -134,6 +136,8 @@ Public Class Capture
                 Try
                     If iPQA < ArrayPQA.Length Then
                         iPQA = iPQA + 1
+                    Else
+                        MsgBox("Maximum Hit")
                     End If
                 Catch e As Exception
                     MsgBox("Maximum Hit")
@@ -161,6 +165,7 @@ Public Class Capture
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         Dim about As New About
         about.ShowDialog()
+        about.Dispose()
     End Sub
 
     Private Sub PictureBoxDisablePQA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxDisablePQA.Click

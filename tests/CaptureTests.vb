@@ -59,6 +59,31 @@ Public Class CaptureTests
         Assert.Equal(New Object() {"a<TAB>b<VT>", "x pqa", "", Nothing, Nothing}, Row(excel.ActiveCell.Offset(-1, 0)))
     End Sub
 
+    ' 21 barcodes and 20 report lines fill the slots; each line past them is dropped with "Maximum Hit".
+    <Fact>
+    Public Sub LinesPastTheSlotsAreDroppedWithMaximumHit()
+        Dim messages As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each shown As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot capture).ToList
+                                       messages.Add(shown)
+                                       shown.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            Type(String.Concat(Enumerable.Range(0, 22).Select(Function(i) "b" & i & vbCr)))
+            Assert.Equal(1, messages.Count)
+            Type("PQA" & vbCr & String.Concat(Enumerable.Range(2, 19).Select(Function(i) "r" & i & vbCr)) & vbCr)
+        Finally
+            timer.Stop()
+        End Try
+        Assert.Equal(2, messages.Count)
+        Assert.Equal("Current Cell: A2", capture.CurrentCellToolStripMenuItem.Text)
+        Assert.Equal(String.Join("<CR>", Enumerable.Range(0, 21).Select(Function(i) "b" & i)), excel.ActiveCell.Offset(-1, 0).Value)
+        Assert.Equal("r20", excel.ActiveCell.Offset(-1, 20).Value)
+    End Sub
+
     <Fact>
     Public Sub ResetForgetsTheLinesSoFar()
         Type("PQA" & vbCr & vbCr & "111" & vbCr & "PQA" & vbCr & "half" & vbCr)
