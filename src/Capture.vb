@@ -28,7 +28,7 @@ Public Class Capture
 
     End Sub
 
-    Private Sub TextBoxPQAInput_TextChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxPQAInput.KeyPress
+    Private Sub TextBoxPQAInput_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxPQAInput.KeyPress
 
         ' Handled = True keeps the key out of the TextBox. Tab and VT are recorded as markers, and
         ' CR closes the line.
