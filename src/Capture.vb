@@ -90,7 +90,6 @@ Public Class Capture
         joinBarcode()
 
         Dim i As Int32
-        Dim processedString As String = ""
         ' Cells are written left to right, starting at the active cell.
         For i = 0 To iPQA - 1
 
