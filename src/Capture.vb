@@ -13,7 +13,7 @@ Public Class Capture
     Private Sub Capture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Show()
         ' The cell address is shown as relative, in the workbook's reference style.
-        CurrentCellToolStripMenuItem.Text = "Current Cell: " & Globals.ThisAddIn.Application.ActiveCell.Address(RowAbsolute:=False, ColumnAbsolute:=False, ReferenceStyle:=Globals.ThisAddIn.Application.Application.ReferenceStyle).ToString
+        CurrentCellToolStripMenuItem.Text = "Current Cell: " & Globals.ThisAddIn.Application.ActiveCell.Address(RowAbsolute:=False, ColumnAbsolute:=False, ReferenceStyle:=Globals.ThisAddIn.Application.Application.ReferenceStyle)
         PictureBoxDisablePQA.Visible = False
         Dim strYear As String
         If DateTime.Today.Year() > 2013 Then
@@ -114,7 +114,7 @@ Public Class Capture
         currentLine = ""
         TextBoxPQAInput.Text = ""
         TextBoxPQAInput.Focus()
-        CurrentCellToolStripMenuItem.Text = "Current Cell: " & Globals.ThisAddIn.Application.ActiveCell.Address(RowAbsolute:=False, ColumnAbsolute:=False, ReferenceStyle:=Globals.ThisAddIn.Application.Application.ReferenceStyle).ToString
+        CurrentCellToolStripMenuItem.Text = "Current Cell: " & Globals.ThisAddIn.Application.ActiveCell.Address(RowAbsolute:=False, ColumnAbsolute:=False, ReferenceStyle:=Globals.ThisAddIn.Application.Application.ReferenceStyle)
     End Sub
 
     Public Sub incrementElement(ByVal i As String)
