@@ -117,8 +117,8 @@ Public Class Capture
         CurrentCellToolStripMenuItem.Text = "Current Cell: " & Globals.ThisAddIn.Application.ActiveCell.Address(RowAbsolute:=False, ColumnAbsolute:=False, ReferenceStyle:=Globals.ThisAddIn.Application.Application.ReferenceStyle)
     End Sub
 
-    Public Sub incrementElement(ByVal i As String)
-        Select Case i
+    Public Sub incrementElement(ByVal counterName As String)
+        Select Case counterName
             Case "iBarcode"
                 Try
                     If iBarcode < ArrayBarcode.Length Then
